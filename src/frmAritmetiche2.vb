@@ -22,7 +22,7 @@ Public Class frmAritmetiche2
         Dim length As Decimal, i As Decimal, j As Decimal
         Dim TmpLong() As Double
         Dim tmpvar As Decimal
-        Dim b As Boolean = False
+        Dim b As Integer = 0
         Dim numero(1) As String, o(0) As String, o1(0) As String, o2(0) As String
         Dim numero1() As Double, numero2() As Double
 
