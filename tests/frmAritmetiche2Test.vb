@@ -18,6 +18,8 @@ Public Class frmAritmetiche2Test
         Dim messaggi As New List(Of String)
         f.txtEspressione.Text = espressione
         ConRisposte(Sub(d)
+                        ' Any other dialog, such as a message box, is closed; the count of questions shows it.
+                        If d IsNot Programma.Forms.frmModal Then d.Close() : Return
                         Dim risposta As String = If(messaggi.Count < risposte.Length, risposte(messaggi.Count), "e")
                         messaggi.Add(f.lblMess.Text)
                         d.Controls.OfType(Of Button)().First(Function(b) b.Tag = risposta).PerformClick()
