@@ -18,7 +18,7 @@ Public Class frmAritmetiche
         Dim i, Primo, Temp As Decimal
         Dim Numeri(), TBNd(), npx() As Double
         Dim Tabella(), TbOp(), TBStr(), NpO() As String
-        Dim NpResult As Decimal
+        Dim NpResult As Double
         ReDim Tabella(1)
         ReDim TbOp(0)
         ReDim TBStr(0)
@@ -57,8 +57,9 @@ Public Class frmAritmetiche
         Next i
         ReDim Numeri(UBound(Tabella))
         For i = 1 To UBound(Tabella)
-            ' CDbl reads the current culture, so the comma must be its decimal separator.
-            Numeri(i) = CDbl(Tabella(i))
+            ' TryParse reads the current culture, so the comma must be its decimal separator. A
+            ' token that is no number, such as a lone "-", counts as 0 like a missing one.
+            Double.TryParse(Tabella(i), Numeri(i))
 
         Next
         ' Elevamenti a potenza.
@@ -146,7 +147,7 @@ Public Class frmAritmetiche
         Dim Parenthesis As Integer
         Dim Founded, OpF As Integer
         Dim Par(2) As Integer
-        Dim F_prec As String
+        Dim F_prec, F_succ As String
 
         If Str1 = "" Then Return 0
 
@@ -157,7 +158,10 @@ Public Class frmAritmetiche
             Return 0
         End If
         ' Keyboard input is changed to the symbols Base reads: "." to the decimal comma, "*" to
-        ' "x", "/" to ":".
+        ' "x", "/" to ":", and spaces are dropped.
+        If Str1.Contains(" ") Then
+            Str1 = Str1.Replace(" ", "")
+        End If
         If Str1.Contains(".") Then
             Str1 = Str1.Replace(".", ",")
         End If
@@ -238,6 +242,11 @@ Public Class frmAritmetiche
             If Founded >= 48 And Founded <= 57 Or Founded = 46 Then
                 F_prec = "x"
             End If
+            ' Likewise a digit right after the closing bracket: "(1+3)2" becomes "4x2".
+            F_succ = ""
+            If Mid(Str1, Par(2) + 1, 1) Like "#" Then
+                F_succ = "x"
+            End If
 
             ' controllo holds the last string logged, so recursive calls on an unchanged string do
             ' not repeat the header.
@@ -263,7 +272,7 @@ Public Class frmAritmetiche
             ' replaces the whole group. The rebuilt string is then solved again, so each pass
             ' removes one group. Example: "2(1+3)" becomes "2x4", then 8.
             Str1 = Eval(Mid(Str1, 1, Par(1) - 1) & F_prec & Eval(CStr(Mid(Str1, Par(1) + 1, Par(2) - Par(1) - 1))).ToString & _
-            Mid(Str1, Par(2) + 1).ToString).ToString
+            F_succ & Mid(Str1, Par(2) + 1).ToString).ToString
         End If
         If controllo <> Str1 Then
             ' parentesi is always 0 here. Any value set above is cleared by the recursive Eval
@@ -512,6 +521,8 @@ Public Class frmAritmetiche
                     End If
                 End If
             End While
+            ' A closing bracket left without its opener is not matched either.
+            If expressionToValidate.Contains(strChiuse(i)) Then Return False
         Next
         ' Se è tutto OK, ritorna True.
         Return True

@@ -33,10 +33,14 @@ Public Class frmAritmeticheTest
     End Sub
 
     ' Powers, then x and :, then + and -, each left to right; keyboard symbols; a minus after an
-    ' operator is the sign of the number.
+    ' operator is the sign of the number, and alone it counts as 0; spaces are skipped; values
+    ' beyond the Decimal range.
     <TestCase("8:2x3+2^3^2-1", "75")>
     <TestCase("1.5*4/3", "2")>
     <TestCase("3x-2+10", "4")>
+    <TestCase("3+-", "3")>
+    <TestCase("2 + 3 x 4", "14")>
+    <TestCase("10^30+1", "1E+30")>
     Public Sub LeRegoleDelCalcolo(ByVal espressione As String, ByVal risultato As String)
         Assert.That(Risolvi(espressione), Does.EndWith("Risultato finale = " & risultato))
     End Sub
