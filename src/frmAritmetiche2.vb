@@ -21,7 +21,7 @@ Public Class frmAritmetiche2
     Public Function Base(ByVal Str1 As String) As Double
         Dim length As Decimal, i As Decimal, j As Decimal
         Dim TmpLong() As Double
-        Dim tmpvar As Decimal
+        Dim tmpvar As Double
         Dim b As Integer = 0
         Dim numero(1) As String, o(0) As String, o1(0) As String, o2(0) As String
         Dim numero1() As Double, numero2() As Double
@@ -71,8 +71,8 @@ Public Class frmAritmetiche2
         ReDim TmpLong(UBound(numero, 1))
         For i = 1 To UBound(numero, 1)
             ' The string converts to Double by the current culture, which is why Eval turns '.'
-            ' into ','.
-            TmpLong(i) = numero(i)
+            ' into ','. A token that is no number, such as a lone '-', counts as 0 like a missing one.
+            Double.TryParse(numero(i), TmpLong(i))
         Next i
         '**********Inizio la ricerca delle POTENZE
         j = 1
@@ -185,7 +185,7 @@ f:
         Dim apertura As Integer
         Dim lbd As Integer, i As Integer
         Dim tonde() As Integer
-        Dim pepe As String
+        Dim pepe As String, dopo As String
 
         If Str1 = "" Then
             Eval = 0
@@ -203,8 +203,9 @@ f:
             Eval = 0
             Exit Function
         End If
-        ' Rewrites the input into the forms Base reads: decimal comma, "x" for multiplication, ":"
-        ' for division.
+        ' Rewrites the input into the forms Base reads: no spaces, decimal comma, "x" for
+        ' multiplication, ":" for division.
+        If Str1.Contains(" ") Then Str1 = Str1.Replace(" ", "")
         If Str1.Contains(".") Then Str1 = Str1.Replace(".", ",")
         If Str1.Contains("*") Then Str1 = Str1.Replace("*", "x")
         If Str1.Contains("/") Then Str1 = Str1.Replace("/", ":")
@@ -257,6 +258,9 @@ f:
             ' A digit right before the opening bracket means implicit multiplication, so "x" is
             ' inserted. apertura stays 0 when the bracket opens the string.
             If apertura >= 48 And apertura <= 57 Or apertura = 46 Then pepe = "x"
+            ' Likewise a digit right after the closing bracket: "(3+1)2" becomes "4x2".
+            dopo = ""
+            If Mid$(Str1, tonde(2) + 1, 1) Like "#" Then dopo = "x"
             ' controllo holds the last string written to the log. Recursion reaches the same
             ' string more than once, and this keeps each one logged only once.
             If controllo <> Str1 Then
@@ -288,7 +292,7 @@ f:
             ' rebuilt string is then evaluated again, so each call removes one outermost pair of
             ' the current kind. Example: "2(3+1)" becomes "2x4" and then 8. The value goes through
             ' ToString, which is why Base accepts the E exponent form.
-            Str1 = Eval(Mid$(Str1, 1, tonde(1) - 1) & pepe & Eval(Mid$(Str1, tonde(1) + 1, tonde(2) - tonde(1) - 1)).ToString & Mid$(Str1, tonde(2) + 1).ToString).ToString
+            Str1 = Eval(Mid$(Str1, 1, tonde(1) - 1) & pepe & Eval(Mid$(Str1, tonde(1) + 1, tonde(2) - tonde(1) - 1)).ToString & dopo & Mid$(Str1, tonde(2) + 1).ToString).ToString
         End If
         If controllo <> Str1 Then
             If parentesi = 0 Then
@@ -332,6 +336,7 @@ f:
             pcb_smile.Image = My.Resources.gueule
             controllo = ""
             partipo = ""
+            parentesi = 0
             operazione = 0
             Exit Sub
         End If

@@ -49,6 +49,17 @@ Public Class frmAritmetiche2Test
         Assert.That(f.lblMess.Text, [Is].EqualTo("Hai commesso 1 errori su 3 passaggi"))
     End Sub
 
+    ' risposte holds one letter for each question. Spaces are skipped, a lone minus counts as 0,
+    ' and values beyond the Decimal range are kept.
+    <TestCase("2 x 3 + 1", "ma", "7")>
+    <TestCase("3+-", "a", "3")>
+    <TestCase("10^30+1", "pa", "1E+30")>
+    Public Sub SpaziSegniEValoriGrandi(ByVal espressione As String, ByVal risposte As String, ByVal risultato As String)
+        Risolvi(espressione, risposte.Select(Function(c) c.ToString()).ToArray())
+
+        Assert.That(f.txtRisultato.Text, Does.EndWith("Risultato finale = " & risultato))
+    End Sub
+
     <Test>
     Public Sub InterrompereSvuotaIlRegistroEPoiSiRicomincia()
         Risolvi("(1+2)x3", "e")
