@@ -16,13 +16,13 @@ Public Class frmAritmetiche
         Dim CalVal As Double
         Dim StartC As Boolean = False
         Dim i, Primo, Temp As Decimal
-        Dim Numeri(), TBNd(), npx() As Double
-        Dim Tabella(), TbOp(), TBStr(), NpO() As String
-        Dim NpResult As Double
+        Dim Numeri(), Numeri1(), Numeri2() As Double
+        Dim Tabella(), Operatori(), Operatori1(), Operatori2() As String
+        Dim Operando As Double
         ReDim Tabella(1)
-        ReDim TbOp(0)
-        ReDim TBStr(0)
-        ReDim NpO(0)
+        ReDim Operatori(0)
+        ReDim Operatori1(0)
+        ReDim Operatori2(0)
 
         If Str1 = "" Then Return 0
 
@@ -46,8 +46,8 @@ Public Class frmAritmetiche
                     ' Only the first non-numeric character after a number is stored as the
                     ' operator. Any others up to the next number are dropped.
                     If StartC = True Then
-                        ReDim Preserve TbOp(Primo)
-                        TbOp(Primo) = Chr(Temp)
+                        ReDim Preserve Operatori(Primo)
+                        Operatori(Primo) = Chr(Temp)
                         Primo = Primo + 1
                         ReDim Preserve Tabella(Primo)
                     End If
@@ -65,78 +65,78 @@ Public Class frmAritmetiche
         ' Elevamenti a potenza.
         Primo = 1
         ' Powers are applied left to right on the running operand, so 2^3^2 gives 64, not 512. The
-        ' remaining operands and operators move to TBNd and TBStr.
-        ReDim TBNd(1)
-        TBNd(Primo) = Numeri(1)
-        For i = 1 To UBound(TbOp)
-            ' NpResult keeps the left operand from before the step, only for the log line.
-            NpResult = TBNd(Primo)
+        ' remaining operands and operators move to Numeri1 and Operatori1.
+        ReDim Numeri1(1)
+        Numeri1(Primo) = Numeri(1)
+        For i = 1 To UBound(Operatori)
+            ' Operando keeps the left operand from before the step, only for the log line.
+            Operando = Numeri1(Primo)
 
-            If TbOp(i) = "^" Then
-                TBNd(Primo) = TBNd(Primo) ^ Numeri(i + 1)
+            If Operatori(i) = "^" Then
+                Numeri1(Primo) = Numeri1(Primo) ^ Numeri(i + 1)
 
-                txtRisultato.Text = txtRisultato.Text & "_" & "Eseguo la potenza --> " & NpResult _
-                    & "^" & Numeri(i + 1) & " = " & TBNd(Primo) & vbCrLf
+                txtRisultato.Text = txtRisultato.Text & "_" & "Eseguo la potenza --> " & Operando _
+                    & "^" & Numeri(i + 1) & " = " & Numeri1(Primo) & vbCrLf
                 ' testo must follow every write to txtRisultato. Later headers rebuild the box
                 ' from testo and would drop anything not copied into it.
                 testo = txtRisultato.Text
             Else
-                ReDim Preserve TBStr(Primo)
-                TBStr(Primo) = TbOp(i)
+                ReDim Preserve Operatori1(Primo)
+                Operatori1(Primo) = Operatori(i)
                 Primo = Primo + 1
-                ReDim Preserve TBNd(Primo)
-                TBNd(Primo) = Numeri(i + 1)
+                ReDim Preserve Numeri1(Primo)
+                Numeri1(Primo) = Numeri(i + 1)
             End If
         Next
         ' If no operator other than "^" remains, the power result is the answer.
-        If UBound(TBStr) = 0 Then Return TBNd(1)
+        If UBound(Operatori1) = 0 Then Return Numeri1(1)
         ' Moltiplicazioni e divisioni.
         Primo = 1
         ' Same pass for "x" and ":", left to right: 8:2x3 gives 12. Example across all passes:
         ' "2+3x4^2" gives 2,3,16, then 2,48, then 50.
-        ReDim npx(1)
-        npx(Primo) = TBNd(1)
-        For i = 1 To UBound(TBStr)
-            NpResult = npx(Primo)
-            If TBStr(i) = "x" Then
-                npx(Primo) = npx(Primo) * TBNd(i + 1)
+        ReDim Numeri2(1)
+        Numeri2(Primo) = Numeri1(1)
+        For i = 1 To UBound(Operatori1)
+            Operando = Numeri2(Primo)
+            If Operatori1(i) = "x" Then
+                Numeri2(Primo) = Numeri2(Primo) * Numeri1(i + 1)
 
                 txtRisultato.Text = txtRisultato.Text & "_" & "Eseguo la moltiplicazione --> " _
-                & NpResult & "x" & TBNd(i + 1) _
-                & " = " & npx(Primo) & vbCrLf
+                & Operando & "x" & Numeri1(i + 1) _
+                & " = " & Numeri2(Primo) & vbCrLf
                 testo = txtRisultato.Text
-            ElseIf TBStr(i) = ":" Then
-                npx(Primo) = npx(Primo) / TBNd(i + 1)
+            ElseIf Operatori1(i) = ":" Then
+                Numeri2(Primo) = Numeri2(Primo) / Numeri1(i + 1)
 
-                txtRisultato.Text = txtRisultato.Text & "_" & "Eseguo la divisione --> " & NpResult & ":" & TBNd(i + 1) & " = " _
-                & npx(Primo) & vbCrLf
+                txtRisultato.Text = txtRisultato.Text & "_" & "Eseguo la divisione --> " & Operando & ":" & Numeri1(i + 1) & " = " _
+                & Numeri2(Primo) & vbCrLf
                 testo = txtRisultato.Text
             Else
-                ReDim Preserve NpO(Primo)
-                NpO(Primo) = TBStr(i)
+                ReDim Preserve Operatori2(Primo)
+                Operatori2(Primo) = Operatori1(i)
                 Primo = Primo + 1
-                ReDim Preserve npx(Primo)
-                npx(Primo) = TBNd(i + 1)
+                ReDim Preserve Numeri2(Primo)
+                Numeri2(Primo) = Numeri1(i + 1)
             End If
         Next i
-        If UBound(NpO) = 0 Then Return npx(1)
+        If UBound(Operatori2) = 0 Then Return Numeri2(1)
         ' Addizioni e sottrazioni.
-        CalVal = npx(1)
+        CalVal = Numeri2(1)
         ' Only "+" and "-" are applied here; any other operator left over is skipped together with
         ' its operand.
-        For i = 1 To UBound(NpO)
-            NpResult = CalVal
-            If NpO(i) = "+" Then
-                CalVal = CalVal + npx(i + 1)
+        For i = 1 To UBound(Operatori2)
+            Operando = CalVal
+            If Operatori2(i) = "+" Then
+                CalVal = CalVal + Numeri2(i + 1)
 
-                txtRisultato.Text = txtRisultato.Text & "_" & "Eseguo l'addizione --> " & NpResult & "+" & _
-                npx(i + 1) & " = " & CalVal & vbCrLf
+                txtRisultato.Text = txtRisultato.Text & "_" & "Eseguo l'addizione --> " & Operando & "+" & _
+                Numeri2(i + 1) & " = " & CalVal & vbCrLf
                 testo = txtRisultato.Text
-            ElseIf NpO(i) = "-" Then
-                CalVal = CalVal - npx(i + 1)
+            ElseIf Operatori2(i) = "-" Then
+                CalVal = CalVal - Numeri2(i + 1)
 
-                txtRisultato.Text = txtRisultato.Text & "_" & "Eseguo la sottrazione --> " & NpResult & "-" & _
-                npx(i + 1) & " = " & CalVal & vbCrLf
+                txtRisultato.Text = txtRisultato.Text & "_" & "Eseguo la sottrazione --> " & Operando & "-" & _
+                Numeri2(i + 1) & " = " & CalVal & vbCrLf
                 testo = txtRisultato.Text
             End If
         Next i
@@ -145,7 +145,7 @@ Public Class frmAritmetiche
 
     Public Function Eval(ByVal Str1 As String) As Double
         Dim Parenthesis As Integer
-        Dim Founded, OpF As Integer
+        Dim Precedente, OpF As Integer
         Dim Par(2) As Integer
         Dim F_prec, F_succ As String
 
@@ -234,12 +234,12 @@ Public Class frmAritmetiche
         ' found, because the loop exits before it decrements.
         If Parenthesis = 1 Then
             If Par(1) > 1 Then
-                Founded = Asc(Mid(Str1, Par(1) - 1, 1))
+                Precedente = Asc(Mid(Str1, Par(1) - 1, 1))
             End If
             F_prec = ""
             ' Viene impostata la variabile F_prec se le parentesi
             ' non rappresentano l'inizio dell'espressione e sono precedute da un numero.
-            If Founded >= 48 And Founded <= 57 Or Founded = 46 Then
+            If Precedente >= 48 And Precedente <= 57 Or Precedente = 46 Then
                 F_prec = "x"
             End If
             ' Likewise a digit right after the closing bracket: "(1+3)2" becomes "4x2".
