@@ -20,7 +20,7 @@ Public Class frmAritmetiche2
     End Sub
     Public Function Base(ByVal Str1 As String) As Double
         Dim length As Decimal, i As Decimal, j As Decimal
-        Dim TmpLong() As Double
+        Dim valori() As Double
         Dim tmpvar As Double
         Dim b As Integer = 0
         Dim numero(1) As String, o(0) As String, o1(0) As String, o2(0) As String
@@ -68,16 +68,16 @@ Public Class frmAritmetiche2
             End If
         Next i
         '*****************Riempio i singoli numeri in un array
-        ReDim TmpLong(UBound(numero, 1))
+        ReDim valori(UBound(numero, 1))
         For i = 1 To UBound(numero, 1)
             ' The string converts to Double by the current culture, which is why Eval turns '.'
             ' into ','. A token that is no number, such as a lone '-', counts as 0 like a missing one.
-            Double.TryParse(numero(i), TmpLong(i))
+            Double.TryParse(numero(i), valori(i))
         Next i
         '**********Inizio la ricerca delle POTENZE
         j = 1
         ReDim numero1(1)
-        numero1(1) = TmpLong(1)
+        numero1(1) = valori(1)
         ' Three passes give precedence: powers, then x and :, then + and -. Each pass folds its
         ' own operators left to right and copies the others, with their right operand, into the
         ' next arrays. Example "2+3x4": pass 2 keeps "+" and folds 3x4 to 12, then pass 3 gives
@@ -85,20 +85,20 @@ Public Class frmAritmetiche2
         For i = 1 To UBound(o, 1) 'passo in rassegna uno ad uno gli operatori di potenza
             tmpvar = numero1(j)
             If o(i) = "^" Then
-                numero1(j) = numero1(j) ^ TmpLong(i + 1)
+                numero1(j) = numero1(j) ^ valori(i + 1)
                 ' The result is computed before the pupil is asked but shown only after the
                 ' answer. If the pupil quits, the jump to f skips the log and the function returns
                 ' what has been computed so far.
                 operazione = 1 : optipo = ("p") : Call interroga()
                 If fine = True Then GoTo f
-                txtRisultato.Text = txtRisultato.Text & "__Eseguo la potenza --> " & tmpvar & "^" & TmpLong(i + 1) & " = " & numero1(j) & vbCrLf
+                txtRisultato.Text = txtRisultato.Text & "__Eseguo la potenza --> " & tmpvar & "^" & valori(i + 1) & " = " & numero1(j) & vbCrLf
                 testo = txtRisultato.Text
                 ' operazione goes back to 0 so that a later bracket question in Eval is not also
                 ' scored as an operation.
                 operazione = 0 : optipo = ("") 'reset
                 ' Replace changes every occurrence of this text in rp. rp is only the displayed
                 ' partial expression; the value comes from the arrays.
-                rp = rp.Replace(tmpvar & "^" & TmpLong(i + 1), numero1(j))
+                rp = rp.Replace(tmpvar & "^" & valori(i + 1), numero1(j))
                 txtRisultato.Text = txtRisultato.Text & "Risultato parziale --> " & rp & vbCrLf
                 testo = txtRisultato.Text
             Else
@@ -106,7 +106,7 @@ Public Class frmAritmetiche2
                 o1(j) = o(i)
                 j = j + 1
                 ReDim Preserve numero1(j)
-                numero1(j) = TmpLong(i + 1)
+                numero1(j) = valori(i + 1)
             End If
         Next i
         '************Se non ci sono altre operazioni il risultato è numero1
@@ -183,9 +183,9 @@ f:
     End Function
     Public Function Eval(ByVal Str1 As String) As Double
         Dim apertura As Integer
-        Dim lbd As Integer, i As Integer
-        Dim tonde() As Integer
-        Dim pepe As String, dopo As String
+        Dim aperte As Integer, i As Integer
+        Dim posizioni() As Integer
+        Dim prima As String, dopo As String
 
         If Str1 = "" Then
             Eval = 0
@@ -209,22 +209,22 @@ f:
         If Str1.Contains(".") Then Str1 = Str1.Replace(".", ",")
         If Str1.Contains("*") Then Str1 = Str1.Replace("*", "x")
         If Str1.Contains("/") Then Str1 = Str1.Replace("/", ":")
-        ReDim tonde(2)
-        lbd = 0
+        ReDim posizioni(2)
+        aperte = 0
         ' Round brackets are handled before square ones and square before curly, wherever they
         ' stand in the string.
         If Str1.Contains("(") Then
             parentesi = 1
             For i = 1 To Str1.Length()
                 If Mid$(Str1, i, 1) = "(" Then
-                    If lbd = 0 Then tonde(1) = i
-                    lbd = lbd + 1
+                    If aperte = 0 Then posizioni(1) = i
+                    aperte = aperte + 1
                 ElseIf Mid$(Str1, i, 1) = ")" Then
-                    ' lbd stays 1 after Exit For, and that is how the check after the loops knows
+                    ' aperte stays 1 after Exit For, and that is how the check after the loops knows
                     ' a matched pair was found. In "2x(3+(4-1))" the pair found is at positions 3
                     ' and 11.
-                    If lbd = 1 Then tonde(2) = i : Exit For
-                    lbd = lbd - 1
+                    If aperte = 1 Then posizioni(2) = i : Exit For
+                    aperte = aperte - 1
                 End If
             Next i
             '*********gestione parentesi quadre *****
@@ -232,11 +232,11 @@ f:
             parentesi = 2
             For i = 1 To Str1.Length()
                 If Mid$(Str1, i, 1) = "[" Then
-                    If lbd = 0 Then tonde(1) = i
-                    lbd = lbd + 1
+                    If aperte = 0 Then posizioni(1) = i
+                    aperte = aperte + 1
                 ElseIf Mid$(Str1, i, 1) = "]" Then
-                    If lbd = 1 Then tonde(2) = i : Exit For
-                    lbd = lbd - 1
+                    If aperte = 1 Then posizioni(2) = i : Exit For
+                    aperte = aperte - 1
                 End If
             Next i
             '*********gestione parentesi graffe
@@ -244,23 +244,23 @@ f:
             parentesi = 3
             For i = 1 To Str1.Length()
                 If Mid$(Str1, i, 1) = "{" Then
-                    If lbd = 0 Then tonde(1) = i
-                    lbd = lbd + 1
+                    If aperte = 0 Then posizioni(1) = i
+                    aperte = aperte + 1
                 ElseIf Mid$(Str1, i, 1) = "}" Then
-                    If lbd = 1 Then tonde(2) = i : Exit For
-                    lbd = lbd - 1
+                    If aperte = 1 Then posizioni(2) = i : Exit For
+                    aperte = aperte - 1
                 End If
             Next i
         End If
-        If lbd = 1 Then
-            If tonde(1) > 1 Then apertura = Asc(Mid$(Str1, tonde(1) - 1, 1))
-            pepe = ""
+        If aperte = 1 Then
+            If posizioni(1) > 1 Then apertura = Asc(Mid$(Str1, posizioni(1) - 1, 1))
+            prima = ""
             ' A digit right before the opening bracket means implicit multiplication, so "x" is
             ' inserted. apertura stays 0 when the bracket opens the string.
-            If apertura >= 48 And apertura <= 57 Or apertura = 46 Then pepe = "x"
+            If apertura >= 48 And apertura <= 57 Or apertura = 46 Then prima = "x"
             ' Likewise a digit right after the closing bracket: "(3+1)2" becomes "4x2".
             dopo = ""
-            If Mid$(Str1, tonde(2) + 1, 1) Like "#" Then dopo = "x"
+            If Mid$(Str1, posizioni(2) + 1, 1) Like "#" Then dopo = "x"
             ' controllo holds the last string written to the log. Recursion reaches the same
             ' string more than once, and this keeps each one logged only once.
             If controllo <> Str1 Then
@@ -292,7 +292,7 @@ f:
             ' rebuilt string is then evaluated again, so each call removes one outermost pair of
             ' the current kind. Example: "2(3+1)" becomes "2x4" and then 8. The value goes through
             ' ToString, which is why Base accepts the E exponent form.
-            Str1 = Eval(Mid$(Str1, 1, tonde(1) - 1) & pepe & Eval(Mid$(Str1, tonde(1) + 1, tonde(2) - tonde(1) - 1)).ToString & dopo & Mid$(Str1, tonde(2) + 1).ToString).ToString
+            Str1 = Eval(Mid$(Str1, 1, posizioni(1) - 1) & prima & Eval(Mid$(Str1, posizioni(1) + 1, posizioni(2) - posizioni(1) - 1)).ToString & dopo & Mid$(Str1, posizioni(2) + 1).ToString).ToString
         End If
         If controllo <> Str1 Then
             If parentesi = 0 Then
@@ -630,7 +630,7 @@ f:
 
     End Sub
 
-    Private Sub frmEspressioniAritmetiche2_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmAritmetiche2_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         lblMess.Text = "Ciao"
         pcbAeA.Image = My.Resources.AA
         pcb_smile.Image = My.Resources.ciao
