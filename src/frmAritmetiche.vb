@@ -4,7 +4,7 @@ Public Class frmAritmetiche
     Private canClose As String
     Private parentesi As Integer
     Private StringToPrint As String
-    Private controllo, risultato, espressione, testo As String
+    Private controllo, risultato, testo As String
 
     Private Sub frmAritmetiche_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles Me.Closing
         If Not canClose Then
@@ -271,8 +271,8 @@ Public Class frmAritmetiche
             ' The body of the group is solved first and its Double result, formatted by ToString,
             ' replaces the whole group. The rebuilt string is then solved again, so each pass
             ' removes one group. Example: "2(1+3)" becomes "2x4", then 8.
-            Str1 = Eval(Mid(Str1, 1, Par(1) - 1) & F_prec & Eval(CStr(Mid(Str1, Par(1) + 1, Par(2) - Par(1) - 1))).ToString & _
-            F_succ & Mid(Str1, Par(2) + 1).ToString).ToString
+            Str1 = Eval(Mid(Str1, 1, Par(1) - 1) & F_prec & Eval(Mid(Str1, Par(1) + 1, Par(2) - Par(1) - 1)).ToString & _
+            F_succ & Mid(Str1, Par(2) + 1)).ToString
         End If
         If controllo <> Str1 Then
             ' parentesi is always 0 here. Any value set above is cleared by the recursive Eval

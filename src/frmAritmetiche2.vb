@@ -3,7 +3,6 @@ Imports System.ComponentModel
 Public Class frmAritmetiche2
     Dim canClose As String
     Private risposta As String
-    Private tmpStr1 As String
     Private rp As String
     Public partipo As String, optipo As String
     Public parentesi As Integer, operazione As Integer
@@ -12,14 +11,13 @@ Public Class frmAritmetiche2
     Private StringToPrint As String
     Private controllo As String
     Private risultato As String
-    Private espressione As String
     Dim testo As String
 
     Private Sub frmAritmetiche2_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles Me.Closing
         If Not canClose Then e.Cancel = True
     End Sub
     Public Function Base(ByVal Str1 As String) As Double
-        Dim length As Decimal, i As Decimal, j As Decimal
+        Dim i As Decimal, j As Decimal
         Dim valori() As Double
         Dim tmpvar As Double
         Dim b As Integer = 0
@@ -40,9 +38,8 @@ Public Class frmAritmetiche2
         partipo = 0
         rp = Str1
         j = 1
-        length = Str1.Length()
         '****************Con questa FOR rendo tutti i numeri che compongono l'espressione da elaborare in un array
-        For i = 1 To length
+        For i = 1 To Str1.Length
             tmpvar = Asc(Mid$(Str1, i, 1))
             ' A '-' is read as a sign only when no digit has come since the last operator, so
             ' "2x-3" gives the operands 2 and -3, while in "5-3" the '-' becomes an operator. The
@@ -292,7 +289,7 @@ f:
             ' rebuilt string is then evaluated again, so each call removes one outermost pair of
             ' the current kind. Example: "2(3+1)" becomes "2x4" and then 8. The value goes through
             ' ToString, which is why Base accepts the E exponent form.
-            Str1 = Eval(Mid$(Str1, 1, posizioni(1) - 1) & prima & Eval(Mid$(Str1, posizioni(1) + 1, posizioni(2) - posizioni(1) - 1)).ToString & dopo & Mid$(Str1, posizioni(2) + 1).ToString).ToString
+            Str1 = Eval(Mid$(Str1, 1, posizioni(1) - 1) & prima & Eval(Mid$(Str1, posizioni(1) + 1, posizioni(2) - posizioni(1) - 1)).ToString & dopo & Mid$(Str1, posizioni(2) + 1)).ToString
         End If
         If controllo <> Str1 Then
             If parentesi = 0 Then
